@@ -97,8 +97,7 @@ Public Class frmMain
         Try
             Dim strNIP As String = DalleVex.Security.Validation.Numbers.CheckNIP(txtNIP.Text)
             lblNIP.Text = strNIP & " jest poprawny!"
-            Dim num As New DalleVex.Security.Validation.Numbers
-            lblNIP.Text += vbCrLf & num.UrzadSkarbowyByNIP(strNIP)
+            lblNIP.Text += vbCrLf & Num.UrzadSkarbowyByNIP(strNIP)
         Catch ex As Exception
             lblNIP.Text = ex.Message()
         End Try
