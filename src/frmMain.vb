@@ -84,11 +84,9 @@ Public Class frmMain
     End Sub
 
     Private Sub LockControls()
-        For Each ctl As Object In Me.Controls
-            If TypeOf ctl Is Button Then
-                CType(ctl, Button).Enabled = Not CType(ctl, Button).Enabled
-            ElseIf TypeOf ctl Is GroupBox Then
-                CType(ctl, GroupBox).Enabled = Not CType(ctl, GroupBox).Enabled
+        For Each ctl As Control In Me.Controls
+            If TypeOf ctl Is Button OrElse TypeOf ctl Is GroupBox Then
+                ctl.Enabled = Not ctl.Enabled
             End If
         Next
     End Sub
